@@ -1,0 +1,1 @@
+var jqueryPlain = 1;

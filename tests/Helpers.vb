@@ -39,8 +39,8 @@ Friend Module Helpers
         Assert.Equal(200, Fetch(Copy & "/Session?" & query, cookies).Status)
     End Sub
 
-    ''' <summary>Runs SQL, its values as @p0, @p1…, on SqlDbConnStr, whose |DataDirectory| is folder.</summary>
-    Public Function Execute(folder As String, sql As String, ParamArray values() As Object) As DataTable
+    ''' <summary>Runs SQL, its values as @p0, @p1…, on SqlDbConnStr, and points its |DataDirectory| at folder.</summary>
+    Public Sub Execute(folder As String, sql As String, ParamArray values() As Object)
         AppDomain.CurrentDomain.SetData("DataDirectory", folder)
         Using cn = MyDBTools.DBSQLTool.OpenConnection(), cmd = cn.CreateCommand()
             cmd.CommandText = sql
@@ -50,13 +50,9 @@ Friend Module Helpers
                 parameter.Value = values(i)
                 cmd.Parameters.Add(parameter)
             Next
-            Using reader = cmd.ExecuteReader()
-                Dim table As New DataTable
-                table.Load(reader)
-                Return table
-            End Using
+            cmd.ExecuteNonQuery()
         End Using
-    End Function
+    End Sub
 End Module
 
 ''' <summary>

@@ -42,7 +42,7 @@ Public Class SessionTests
             Dim session As New CookieContainer
             Visit(session, "default_UserSysNo=" & userSysNo)
             Visit(session, "abandon=1")
-            Dim logoffTime = Execute(data, "Select LogoffTime From sysUser Where UserSysNo = @p0", 7).Rows(0)(0)
+            Dim logoffTime = MyDBTools.DBSQLTool.GetDBTable("Select LogoffTime From sysUser").Rows(0)(0)
             If userSysNo = "x7" Then
                 Assert.IsType(Of DBNull)(logoffTime)
             Else

@@ -6,6 +6,9 @@ Namespace DB.sysMenu.DAT
         ''' </summary>
         Public Sub Logout(session As HttpSessionState)
             If session Is Nothing Then session = HttpContext.Current.Session
+            ' Read before the connection opens: under Mono the ending session's items can be cleared
+            ' while Session_End still runs.
+            Dim userNumber = ToolsFun.StrFun.atoi(session("default_UserSysNo"))
             Using cn = MyDBTools.DBSQLTool.OpenConnection(), cmd = cn.CreateCommand()
                 cmd.CommandText = "Update sysUser Set LogoffTime = @LogoffTime Where UserSysNo = @UserSysNo"
                 Dim logoffTime = cmd.CreateParameter()
@@ -14,7 +17,7 @@ Namespace DB.sysMenu.DAT
                 cmd.Parameters.Add(logoffTime)
                 Dim userSysNo = cmd.CreateParameter()
                 userSysNo.ParameterName = "@UserSysNo"
-                userSysNo.Value = ToolsFun.StrFun.atoi(session("default_UserSysNo"))
+                userSysNo.Value = userNumber
                 cmd.Parameters.Add(userSysNo)
                 cmd.ExecuteNonQuery()
             End Using

@@ -5,7 +5,7 @@ Imports Microsoft.Practices.Unity
 
 Namespace Unity.WebForms
     Public Module HttpApplicationStateExtensions
-        ''' <summary>Keeps the container in the application state, where the pages' resolver finds it.</summary>
+        ''' <summary>Keeps the container in the application state.</summary>
         <Extension()>
         Public Sub SetContainer(appState As HttpApplicationState, container As IUnityContainer)
             appState("UnityContainer") = container

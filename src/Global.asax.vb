@@ -9,8 +9,8 @@ Public Class Global_asax
         ' application starts up
         RouteConfig.RegisterRoutes(System.Web.Routing.RouteTable.Routes)
         BundleConfig.RegisterBundles(System.Web.Optimization.BundleTable.Bundles)
-        ' WebActivator's PostApplicationStartMethod also runs PostStart, so startup creates a
-        ' container in both places.
+        ' WebActivator's PostApplicationStartMethod also runs PostStart; only the first call
+        ' creates the container.
         UnityWebFormsStart.PostStart()
         AutoMapperConfig.Initialize()
     End Sub

@@ -5,13 +5,17 @@ Imports Unity.WebForms
 
 ''' <summary>
 ''' Holds the Unity setup. PostStart is named in the WebActivator attribute above and is also called
-''' directly from Global_asax.Application_Start. Each call creates a new container and passes it to
-''' SetContainer.
+''' directly from Global_asax.Application_Start. Only the first call creates a container and passes
+''' it to SetContainer.
 ''' </summary>
 Public Module UnityWebFormsStart
 
+    Private started As Boolean
+
     ''' <summary>Contains the PostStart method called by WebActivator.</summary>
     Public Sub PostStart()
+        If started Then Return
+        started = True
         ' Create the IoC container
         Dim container As Microsoft.Practices.Unity.IUnityContainer = New Microsoft.Practices.Unity.UnityContainer()
 

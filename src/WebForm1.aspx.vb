@@ -10,6 +10,7 @@ Public Class WebForm1
         Catch ex As SqlException
             Response.Write(ex.Number & "<BR>" & ex.Message)
         Catch ex As System.Exception
+            Response.Write(ex.Message)
         End Try
     End Sub
 

@@ -58,14 +58,19 @@ End Module
 ''' <summary>
 ''' Code of the tests' own pages Probe (no session) and Session in the copy of the site. Both list the
 ''' application state, and the registrations of the Unity container in it, each with the class that
-''' it resolves to.
+''' it resolves to. PostStart in the query runs UnityWebFormsStart.PostStart once more and says
+''' whether the container stayed the same.
 ''' </summary>
 Public Class ProbePage
     Inherits System.Web.UI.Page
 
     Protected Overrides Sub OnLoad(e As EventArgs)
         For Each key As String In Request.QueryString
-            If Context.Session Is Nothing Then
+            If key = "PostStart" Then
+                Dim container = Application("UnityContainer")
+                UnityWebFormsStart.PostStart()
+                Response.Write("SameContainer=" & (container Is Application("UnityContainer")) & vbLf)
+            ElseIf Context.Session Is Nothing Then
                 If Request.QueryString(key) = "" Then Application.Remove(key) Else Application(key) = Request.QueryString(key)
             ElseIf key = "abandon" Then
                 Session.Abandon()

@@ -29,6 +29,10 @@ Public Class SiteTests
         Assert.Equal(200, response.Status)
         Assert.Contains("id=""form1""", response.Body)
         Assert.DoesNotContain("<BR>", response.Body)
+        Dim data = IO.Path.Combine(Environment.GetEnvironmentVariable("NORVIREX_COPY"), "App_Data")
+        Execute(data, "Drop Table Y105_AccExch")
+        Assert.Contains("no such table", Fetch(Copy & "/WebForm1").Body)
+        Execute(data, "Create Table Y105_AccExch (AccExchNo INTEGER PRIMARY KEY)")
     End Sub
 
     <Fact>

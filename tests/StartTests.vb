@@ -7,5 +7,6 @@ Public Class StartTests
             Dim types = registration.Value.Split(" "c)
             Assert.Equal(types(0), types(1))
         Next
+        Assert.Equal("True", App("PostStart=1")("SameContainer"))
     End Sub
 End Class

@@ -28,7 +28,7 @@ Public Class SiteTests
         Dim response = Fetch(Site & "/WebForm1")
         Assert.Equal(200, response.Status)
         Assert.Contains("id=""form1""", response.Body)
-        Assert.DoesNotContain("<BR>", response.Body)
+        Assert.StartsWith("<!DOCTYPE", response.Body.TrimStart())
         Dim data = IO.Path.Combine(Environment.GetEnvironmentVariable("NORVIREX_COPY"), "App_Data")
         Execute(data, "Drop Table Y105_AccExch")
         Assert.Contains("no such table", Fetch(Copy & "/WebForm1").Body)

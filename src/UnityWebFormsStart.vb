@@ -81,7 +81,7 @@ Public Module UnityWebFormsStart
         ' it asks for. The same holds for approved, Pay and RptInputData against their *T
         ' counterparts.
         container.RegisterType(Of PrePay.Interface.Repository.ItsbPrePayRepository, PrePay.Repository.tsbPrePayRepository)(New Microsoft.Practices.Unity.InjectionConstructor(connectionString, providerName))
-        'ts b_Pay專案
+        'tsb_Pay專案
         container.RegisterType(Of tsbPayT.Interface.Repository.ItsbPayRepository, tsbPayT.Repository.tsbPayRepository)(New Microsoft.Practices.Unity.InjectionConstructor(connectionString, providerName))
         container.RegisterType(Of tsbPayDtlT.Interface.Repository.ItsbPayDtlRepository, tsbPayDtlT.Repository.tsbPayDtlRepository)(New Microsoft.Practices.Unity.InjectionConstructor(connectionString, providerName))
         container.RegisterType(Of tsbPayOffsetT.Interface.Repository.ItsbPayOffsetRepository, tsbPayOffsetT.Repository.tsbPayOffsetRepository)(New Microsoft.Practices.Unity.InjectionConstructor(connectionString, providerName))
@@ -153,7 +153,7 @@ Public Module UnityWebFormsStart
         ' Service counterpart of the PrePay repository mapping. It is a separate interface from
         ' tsbPrePayT's and does not replace it.
         container.RegisterType(Of PrePay.Interface.Service.ItsbPrePayService, PrePay.Service.tsbPrePayService)(New Microsoft.Practices.Unity.InjectionConstructor())
-        'ts b_Pay專案
+        'tsb_Pay專案
         container.RegisterType(Of tsbPayT.Interface.Service.ItsbPayService, tsbPayT.Service.tsbPayService)(New Microsoft.Practices.Unity.InjectionConstructor())
         container.RegisterType(Of tsbPayDtlT.Interface.Service.ItsbPayDtlService, tsbPayDtlT.Service.tsbPayDtlService)(New Microsoft.Practices.Unity.InjectionConstructor())
         container.RegisterType(Of tsbPayOffsetT.Interface.Service.ItsbPayOffsetService, tsbPayOffsetT.Service.tsbPayOffsetService)(New Microsoft.Practices.Unity.InjectionConstructor())
